@@ -5,6 +5,10 @@ Namespace My
         Public Sub New()
         End Sub
 
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.VirtualLicensingMgr.frmMain
+        End Sub
+
     End Class
 
 End Namespace
