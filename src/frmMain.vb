@@ -101,7 +101,7 @@ Friend Class frmMain
                 ' convert to user text
                 Me.txtCurrent.Text = GetUserTextFromDotName(strDotName)
                 Me.txtCurrent.ReadOnly = True
-                Me.txtCurrent.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                Me.txtCurrent.BackColor = System.Drawing.SystemColors.Control
 
                 Dim iIndex As Integer
                 Dim strStringTableUserText As String
@@ -142,7 +142,8 @@ Friend Class frmMain
             ' If the key is missing, OpenSubKey gives Nothing and this line throws. The Catch
             ' swallows it, so m_strDotNameArray stays Nothing.
             Dim strValueNames() As String = rkBoardGroup.GetValueNames
-            ' There is one slot per registry value. The value data, not the value name, becomes
+            ' There is one slot per distinct dot name, so the default value, which repeats a
+            ' registered one, is not listed twice. The value data, not the value name, becomes
             ' the dot name.
             m_strDotNameArray = CType(System.Array.CreateInstance(GetType(String), strValueNames.Length), String())
             Dim strValue As String
@@ -151,9 +152,12 @@ Friend Class frmMain
                 ' If a value cannot be converted, the loop stops here and the remaining slots stay
                 ' Nothing.
                 strValue = CStr(rkBoardGroup.GetValue(strValueName))
-                m_strDotNameArray.SetValue(strValue, iCount)
-                iCount += 1
+                If ValueIsUnique(strValue) Then
+                    m_strDotNameArray.SetValue(strValue, iCount)
+                    iCount += 1
+                End If
             Next 'strValueName
+            ReDim Preserve m_strDotNameArray(iCount - 1)
 
             rkBoardGroup.Close()
 
