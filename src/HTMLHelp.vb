@@ -129,5 +129,6 @@ Module HTMLHelp
 	'The WhatsThis button is default on all forms.  Calling this method will disable
 	'it on the Form that calls it.  This should be called int the Form_Load event.
 	Public Sub DisableWTH(ByRef frm As System.Windows.Forms.Form)
+		frm.HelpButton = False
 	End Sub
 End Module

@@ -65,7 +65,7 @@ Partial Class frmMain
         Me.BackColor = System.Drawing.SystemColors.Control
         Me.ControlBox = True
         Me.Enabled = True
-        Me.KeyPreview = False
+        Me.KeyPreview = True
         Me.Cursor = System.Windows.Forms.Cursors.Default
         Me.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.ShowInTaskbar = True
