@@ -4,7 +4,7 @@ Imports VB = Microsoft.VisualBasic
 ''' <summary>
 ''' Wraps registry access for the whole machine (LocalMachine) and the current user (CurrentUser).
 ''' Reads fall back to the caller's default, and writes and deletes report success as a Boolean.
-''' Every registry error is swallowed by an empty Catch.
+''' Every registry error is swallowed by a Catch. The reads and deletes close there a key that the error left open.
 ''' </summary>
 Friend Class CRegSettings
 	
@@ -39,6 +39,7 @@ Friend Class CRegSettings
 			End If
 			
 		Catch
+			If Not clsRegistryWrite Is Nothing Then clsRegistryWrite.Close()
 		End Try
 		
 		
@@ -71,6 +72,7 @@ Friend Class CRegSettings
 			End If
 			
 		Catch
+			If Not clsRegistryWrite Is Nothing Then clsRegistryWrite.Close()
 		End Try
 		
 		
@@ -154,6 +156,7 @@ Friend Class CRegSettings
 			End If
 			
 		Catch
+			If Not clsRegistryWrite Is Nothing Then clsRegistryWrite.Close()
 		End Try
 		
 		
@@ -184,6 +187,7 @@ Friend Class CRegSettings
 			End If
 			
 		Catch
+			If Not clsRegistryWrite Is Nothing Then clsRegistryWrite.Close()
 		End Try
 		
 		
@@ -261,6 +265,7 @@ Friend Class CRegSettings
 			DeleteMachineKey = True
 			
 		Catch
+			If Not clsRegistry Is Nothing Then clsRegistry.Close()
 		End Try
 		
 	End Function
@@ -283,6 +288,7 @@ Friend Class CRegSettings
 			DeleteUserKey = True
 			
 		Catch
+			If Not clsRegistry Is Nothing Then clsRegistry.Close()
 		End Try
 		
 	End Function
@@ -307,6 +313,7 @@ Friend Class CRegSettings
 			DeleteMachineItem = True
 			
 		Catch
+			If Not clsRegistry Is Nothing Then clsRegistry.Close()
 		End Try
 		
 	End Function
@@ -329,6 +336,7 @@ Friend Class CRegSettings
 			DeleteUserItem = True
 			
 		Catch
+			If Not clsRegistry Is Nothing Then clsRegistry.Close()
 		End Try
 		
 	End Function

@@ -165,6 +165,7 @@ Friend Class frmMain
 
             PopulateDotNames = True
         Catch
+            If Not rkBoardGroup Is Nothing Then rkBoardGroup.Close()
         End Try
 
     End Function
