@@ -63,7 +63,7 @@ Module HTMLHelp
 	Public Function SetHelpStrings(ByVal nHelpTypeCode As Short) As String
 		SetHelpStrings = ""
 		Select Case nHelpTypeCode
-			Case 1
+			Case HH_DEFAULT_HELPFILE_ID
 				SetHelpStrings = My.Application.Info.DirectoryPath & "\EditorLicensingMgr.chm"
 		End Select
 	End Function

@@ -38,7 +38,7 @@ Friend Class frmMain
     End Sub
 
     Private Sub HelpButton_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles HelpButton_Renamed.Click
-        ShowHelpMapNumber(1, HELP_MAIN)
+        ShowHelpMapNumber(HH_DEFAULT_HELPFILE_ID, HELP_MAIN)
     End Sub
 
     Private Sub OKButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OKButton.Click
@@ -70,7 +70,7 @@ Friend Class frmMain
         Dim Shift As Short = CShort(eventArgs.KeyData \ &H10000)
         'look for form help key
         If KeyCode = System.Windows.Forms.Keys.F1 Then
-            ShowHelpMapNumber(1, HELP_MAIN)
+            ShowHelpMapNumber(HH_DEFAULT_HELPFILE_ID, HELP_MAIN)
         End If
 
     End Sub
