@@ -65,11 +65,8 @@ Friend Class frmMain
     End Sub
 
     Private Sub frmMain_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
-        Dim KeyCode As Short = CShort(eventArgs.KeyCode)
-        ' This moves the modifier bits down: Shift gives 1, Ctrl 2, Alt 4, and Ctrl+Shift 3.
-        Dim Shift As Short = CShort(eventArgs.KeyData \ &H10000)
         'look for form help key
-        If KeyCode = System.Windows.Forms.Keys.F1 Then
+        If eventArgs.KeyCode = System.Windows.Forms.Keys.F1 Then
             ShowHelpMapNumber(HH_DEFAULT_HELPFILE_ID, HELP_MAIN)
         End If
 
