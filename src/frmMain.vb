@@ -144,7 +144,7 @@ Friend Class frmMain
             ' There is one slot per distinct dot name, so the default value, which repeats a
             ' registered one, is not listed twice. The value data, not the value name, becomes
             ' the dot name.
-            m_strDotNameArray = CType(System.Array.CreateInstance(GetType(String), strValueNames.Length), String())
+            ReDim m_strDotNameArray(strValueNames.Length - 1)
             Dim strValue As String
             Dim strValueName As String
             For Each strValueName In strValueNames
@@ -152,7 +152,7 @@ Friend Class frmMain
                 ' Nothing.
                 strValue = CStr(rkBoardGroup.GetValue(strValueName))
                 If ValueIsUnique(strValue) Then
-                    m_strDotNameArray.SetValue(strValue, iCount)
+                    m_strDotNameArray(iCount) = strValue
                     iCount += 1
                 End If
             Next 'strValueName
