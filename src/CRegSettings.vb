@@ -9,7 +9,7 @@ Imports VB = Microsoft.VisualBasic
 Friend Class CRegSettings
 	
 	Function GetMachineStringValue(ByVal strRegistryKey As String, ByVal strItemName As String, ByVal strDefault As String) As String
-		Dim clsRegistryWrite As Microsoft.Win32.RegistryKey
+		Dim clsRegistry As Microsoft.Win32.RegistryKey
 		Dim strValue As String
 		
 		
@@ -19,27 +19,27 @@ Friend Class CRegSettings
 		
 		Try 
 			
-			clsRegistryWrite = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(strRegistryKey)
+			clsRegistry = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(strRegistryKey)
 			
-			If Not clsRegistryWrite Is Nothing Then
+			If Not clsRegistry Is Nothing Then
 				
 				Dim strFind As String
 				' With Option Strict Off this converts whatever is stored to String. A DWORD comes
 				' back as its decimal text, while a type that cannot convert throws and leaves the
 				' default in place.
-				strFind = clsRegistryWrite.GetValue(strItemName)
+				strFind = clsRegistry.GetValue(strItemName)
 				' A value stored as an empty string is returned as empty, not replaced by the
 				' default.
 				If Not strFind Is Nothing Then
 					strValue = strFind
 				End If
 				
-				clsRegistryWrite.Close()
+				clsRegistry.Close()
 				
 			End If
 			
 		Catch
-			If Not clsRegistryWrite Is Nothing Then clsRegistryWrite.Close()
+			If Not clsRegistry Is Nothing Then clsRegistry.Close()
 		End Try
 		
 		
@@ -48,31 +48,31 @@ Friend Class CRegSettings
 	End Function
 	
 	Function GetMachineDWORDValue(ByVal strRegistryKey As String, ByVal strItemName As String, ByVal lDefault As Integer) As Integer
-		Dim clsRegistryWrite As Microsoft.Win32.RegistryKey
+		Dim clsRegistry As Microsoft.Win32.RegistryKey
 		Dim lValue As Integer
 		
 		lValue = lDefault
 		
 		Try 
 			
-			clsRegistryWrite = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(strRegistryKey)
+			clsRegistry = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(strRegistryKey)
 			
-			If Not clsRegistryWrite Is Nothing Then
+			If Not clsRegistry Is Nothing Then
 				
 				Dim objFind As Object
-				objFind = clsRegistryWrite.GetValue(strItemName)
+				objFind = clsRegistry.GetValue(strItemName)
 				If Not objFind Is Nothing Then
 					' This is a late-bound conversion to Integer. A numeric string such as "12"
 					' gives 12, while non-numeric text throws and keeps the default.
 					lValue = objFind
 				End If
 				
-				clsRegistryWrite.Close()
+				clsRegistry.Close()
 				
 			End If
 			
 		Catch
-			If Not clsRegistryWrite Is Nothing Then clsRegistryWrite.Close()
+			If Not clsRegistry Is Nothing Then clsRegistry.Close()
 		End Try
 		
 		
@@ -133,7 +133,7 @@ Friend Class CRegSettings
 	End Function
 	
 	Function GetUserStringValue(ByVal strRegistryKey As String, ByVal strItemName As String, ByVal strDefault As String) As String
-		Dim clsRegistryWrite As Microsoft.Win32.RegistryKey
+		Dim clsRegistry As Microsoft.Win32.RegistryKey
 		Dim strValue As String
 		
 		
@@ -141,22 +141,22 @@ Friend Class CRegSettings
 		
 		Try 
 			
-			clsRegistryWrite = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(strRegistryKey)
+			clsRegistry = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(strRegistryKey)
 			
-			If Not clsRegistryWrite Is Nothing Then
+			If Not clsRegistry Is Nothing Then
 				
 				Dim strFind As String
-				strFind = clsRegistryWrite.GetValue(strItemName)
+				strFind = clsRegistry.GetValue(strItemName)
 				If Not strFind Is Nothing Then
 					strValue = strFind
 				End If
 				
-				clsRegistryWrite.Close()
+				clsRegistry.Close()
 				
 			End If
 			
 		Catch
-			If Not clsRegistryWrite Is Nothing Then clsRegistryWrite.Close()
+			If Not clsRegistry Is Nothing Then clsRegistry.Close()
 		End Try
 		
 		
@@ -165,29 +165,29 @@ Friend Class CRegSettings
 	End Function
 	
 	Function GetUserDWORDValue(ByVal strRegistryKey As String, ByVal strItemName As String, ByVal lDefault As Integer) As Integer
-		Dim clsRegistryWrite As Microsoft.Win32.RegistryKey
+		Dim clsRegistry As Microsoft.Win32.RegistryKey
 		Dim lValue As Integer
 		
 		lValue = lDefault
 		
 		Try 
 			
-			clsRegistryWrite = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(strRegistryKey)
+			clsRegistry = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(strRegistryKey)
 			
-			If Not clsRegistryWrite Is Nothing Then
+			If Not clsRegistry Is Nothing Then
 				
 				Dim objFind As Object
-				objFind = clsRegistryWrite.GetValue(strItemName)
+				objFind = clsRegistry.GetValue(strItemName)
 				If Not objFind Is Nothing Then
 					lValue = objFind
 				End If
 				
-				clsRegistryWrite.Close()
+				clsRegistry.Close()
 				
 			End If
 			
 		Catch
-			If Not clsRegistryWrite Is Nothing Then clsRegistryWrite.Close()
+			If Not clsRegistry Is Nothing Then clsRegistry.Close()
 		End Try
 		
 		
